@@ -47,6 +47,7 @@ Partial Class Form1
         Me.ArquivoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SairToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ConfiguraçõesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.VerCréditosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.proximo = New System.Windows.Forms.Button()
         Me.siteescolhido = New System.Windows.Forms.ComboBox()
@@ -284,7 +285,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArquivoToolStripMenuItem, Me.ConfiguraçõesToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArquivoToolStripMenuItem, Me.ConfiguraçõesToolStripMenuItem, Me.VerCréditosToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(800, 24)
@@ -309,6 +310,12 @@ Partial Class Form1
         Me.ConfiguraçõesToolStripMenuItem.Name = "ConfiguraçõesToolStripMenuItem"
         Me.ConfiguraçõesToolStripMenuItem.Size = New System.Drawing.Size(88, 20)
         Me.ConfiguraçõesToolStripMenuItem.Text = "&Configurações"
+        '
+        'VerCréditosToolStripMenuItem
+        '
+        Me.VerCréditosToolStripMenuItem.Name = "VerCréditosToolStripMenuItem"
+        Me.VerCréditosToolStripMenuItem.Size = New System.Drawing.Size(82, 20)
+        Me.VerCréditosToolStripMenuItem.Text = "Ver Créditos"
         '
         'Label11
         '
@@ -419,6 +426,7 @@ Partial Class Form1
     Friend WithEvents ArquivoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SairToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConfiguraçõesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerCréditosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser

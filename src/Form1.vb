@@ -143,7 +143,7 @@ Public Class Form1
         Label11.Text = "Sites Visitados : " & Cvisitados
     End Sub
 
-    Private Sub VerCréditosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub VerCréditosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerCréditosToolStripMenuItem.Click
         Dim pes = ""
         For Each item In SitesCad.Items
             Dim pers = Split(item, ":::", 3)

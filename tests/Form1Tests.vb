@@ -220,6 +220,18 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub View_credits_menu_item_runs_its_handler()
+        Open()
+        Register("A", "http://a.com", "Internet")
+        Assert.Same(f.VerCréditosToolStripMenuItem, f.MenuStrip1.Items(f.MenuStrip1.Items.IndexOf(f.ConfiguraçõesToolStripMenuItem) + 1))
+        Assert.Equal("Ver Créditos", f.VerCréditosToolStripMenuItem.Text)
+        ' Mono's WebBrowser has no page engine and ignores Navigate: with no browser to send to
+        ' creditos.php, the click shows that it reaches the handler.
+        f.WebBrowser1 = Nothing
+        Assert.Throws(Of NullReferenceException)(Sub() f.VerCréditosToolStripMenuItem.PerformClick())
+    End Sub
+
+    <Fact>
     Public Sub Exit_closes_the_window()
         Open()
         f.SairToolStripMenuItem.PerformClick()
