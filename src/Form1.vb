@@ -53,6 +53,7 @@ Public Class Form1
             AceitaPorno = partes(0)
             If AceitaPorno = "sim" Then adlsim.Checked = True Else adlnao.Checked = True
             Dim lista = Split(partes(1), "%%", 100000)
+            If partes(1) = "" Then lista = New String() {}
             SitesCad.Items.AddRange(lista)
             For Each it As String In lista
                 Dim item = Split(it, ":::", 3)
@@ -171,7 +172,7 @@ Public Class Form1
                 End If
                 w = w + 1
             Next
-            siteescolhido.SelectedIndex = Padrao
+            If siteescolhido.Items.Count > 0 Then siteescolhido.SelectedIndex = Padrao
         End If
 
     End Sub

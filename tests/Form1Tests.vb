@@ -133,6 +133,16 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Delete_the_last_site_leaves_both_lists_empty()
+        Open()
+        Register("A", "http://a.com", "Internet")
+        f.SitesCad.SelectedIndex = 0
+        f.Button7.PerformClick()
+        Assert.Empty(f.SitesCad.Items)
+        Assert.Empty(f.siteescolhido.Items)
+    End Sub
+
+    <Fact>
     Public Sub Save_writes_the_file_and_starts_the_timer()
         Open()
         Register("A", "http://a.com", "Internet")
@@ -141,6 +151,16 @@ Public Class Form1Tests
         Assert.Equal("não||A:::http://a.com:::Internet%%B:::http://b.com:::Lazer||0", Saved())
         Assert.False(f.Panel1.Visible)
         Assert.True(f.Timer1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Start_after_saving_no_sites_opens_with_none()
+        Open()
+        f.Button2.PerformClick()
+        Open()
+        Assert.Empty(f.SitesCad.Items)
+        Assert.Empty(f.siteescolhido.Items)
+        Assert.False(f.Panel1.Visible)
     End Sub
 
     <Fact>
