@@ -14,16 +14,14 @@ Module ExchangeServer
         Console.WriteLine("Listening on " & prefix)
         While True
             Dim context = listener.GetContext()
-            Dim status = 200
-            Dim bytes = Encoding.UTF8.GetBytes(Answer(context.Request, status))
-            context.Response.StatusCode = status
+            Dim bytes = Encoding.UTF8.GetBytes(Answer(context.Request, context.Response))
             context.Response.ContentType = "text/html; charset=utf-8"
             context.Response.OutputStream.Write(bytes, 0, bytes.Length)
             context.Response.Close()
         End While
     End Sub
 
-    Private Function Answer(request As HttpListenerRequest, ByRef status As Integer) As String
+    Private Function Answer(request As HttpListenerRequest, response As HttpListenerResponse) As String
         Dim query = request.QueryString
         Select Case request.Url.AbsolutePath
             Case "/prvisita.php"
@@ -37,7 +35,7 @@ Module ExchangeServer
                 Next
                 Return Page("Créditos", "<table><tr><th>Site</th><th>Créditos</th></tr>" & rows & "</table>")
         End Select
-        status = 404
+        response.StatusCode = 404
         Return Page("Não encontrado", "<p>" & Html(request.Url.AbsolutePath) & "</p>")
     End Function
 
