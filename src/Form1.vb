@@ -139,7 +139,7 @@ Public Class Form1
         Randomize()
         ' r2 is a random number from 0 to 99999, sent as cod so each visit URL differs.
         Dim r2 = CInt(Int(100000 * Rnd()))
-        WebBrowser1.Navigate(URLsis & "prvisita.php?SiteC=" & siteescolhido.SelectedItem & "&cod=" & r2 & "&Aceita=" & AceitaPorno & "&Categoria=" & CatAt)
+        WebBrowser1.Navigate(URLsis & "prvisita.php?SiteC=" & Net.WebUtility.UrlEncode(siteescolhido.SelectedItem) & "&cod=" & r2 & "&Aceita=" & Net.WebUtility.UrlEncode(AceitaPorno) & "&Categoria=" & Net.WebUtility.UrlEncode(CatAt))
         Cvisitados = Cvisitados + 1
         Label11.Text = "Sites Visitados : " & Cvisitados
     End Sub
@@ -152,7 +152,7 @@ Public Class Form1
             pes = pes & pers(1)
         Next
 
-        WebBrowser1.Navigate(URLsis & "creditos.php?Sites=" & pes)
+        WebBrowser1.Navigate(URLsis & "creditos.php?Sites=" & Net.WebUtility.UrlEncode(pes))
 
     End Sub
 
