@@ -72,8 +72,6 @@ Public Class Form1
             End If
 
             Panel1.Visible = False
-            Randomize()
-            Dim r2 = CInt(Int(100000 * Rnd()))
             WebBrowser1.DocumentText = "<center><h1 style='color:#FF5050;'><br><br><br>IMPORTANTE</h1><b>O programa possui um sistema de validação automática<br>Para validar seus créditos é necessário realmente ver o conteúdo dos sites<br>clicando nos links e banners quando achar interessante<br>Evite também clicar demasiadamente</b></center>"
 
             ' Without a saved file the timer is not started here and the settings panel stays
