@@ -8,7 +8,7 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If URL.Text <> "http://" And URL.Text <> "" And Titulo.Text <> "" And Categoria.Text <> "Escolha Uma" Then
             If AceitaPorno = "não" And Categoria.Text = "Pornográfico" Then
-                MessageBox.Show("Para inserir sites com conteúdo adulto (Pornográfico) , você tem que aceitar visualizar sites com conteúdo adulto" & Chr(13) & "Altere sua configuração antes de inserir este site", "Atenção", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly, False)
+                MessageBox.Show("Para inserir sites com conteúdo adulto (Pornográfico) , você tem que aceitar visualizar sites com conteúdo adulto" & vbCr & "Altere sua configuração antes de inserir este site", "Atenção", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly, False)
             Else
                 SitesCad.Items.Add(Titulo.Text & ":::" & URL.Text & ":::" & Categoria.Text)
                 siteescolhido.Items.Add(URL.Text)
@@ -101,7 +101,7 @@ Public Class Form1
         ' The whole joined text is searched, so "Pornográfico" in a title or URL blocks saving
         ' too.
         If AceitaPorno = "não" And texto.Contains("Pornográfico") Then
-            MessageBox.Show("Para inserir sites com conteúdo adulto (Pornográfico) , você tem que aceitar visualizar sites com conteúdo adulto" & Chr(13) & "Altere sua configuração antes de inserir este site", "Atenção", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly, False)
+            MessageBox.Show("Para inserir sites com conteúdo adulto (Pornográfico) , você tem que aceitar visualizar sites com conteúdo adulto" & vbCr & "Altere sua configuração antes de inserir este site", "Atenção", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly, False)
         Else
             ' Load only treats "sim" as accepting adult content; any other first field counts as
             ' "não".
