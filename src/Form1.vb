@@ -55,9 +55,9 @@ Public Class Form1
             Dim lista = Split(partes(1), "%%", 100000)
             If partes(1) = "" Then lista = New String() {}
             SitesCad.Items.AddRange(lista)
-            For Each it As String In lista
-                Dim item = Split(it, ":::", 3)
-                siteescolhido.Items.Add(item(1))
+            For Each item As String In lista
+                Dim campos = Split(item, ":::", 3)
+                siteescolhido.Items.Add(campos(1))
             Next
 
             Padrao = partes(2)
@@ -66,9 +66,9 @@ Public Class Form1
                 ' selects the same site in both.
                 siteescolhido.SelectedIndex = Padrao
                 SitesCad.SelectedIndex = Padrao
-                Dim pers = Split(SitesCad.SelectedItem, ":::", 3)
-                Label10.Text = "Site Padrão Atual : " & pers(0)
-                CatAt = pers(2)
+                Dim campos = Split(SitesCad.SelectedItem, ":::", 3)
+                Label10.Text = "Site Padrão Atual : " & campos(0)
+                CatAt = campos(2)
             End If
 
             Panel1.Visible = False
@@ -84,8 +84,8 @@ Public Class Form1
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         If SitesCad.SelectedItem <> "" Then
             Padrao = SitesCad.SelectedIndex
-            Dim pers = Split(SitesCad.SelectedItem, ":::", 3)
-            Label10.Text = "Site Padrão Atual : " & pers(0)
+            Dim campos = Split(SitesCad.SelectedItem, ":::", 3)
+            Label10.Text = "Site Padrão Atual : " & campos(0)
             siteescolhido.SelectedIndex = Padrao
         End If
     End Sub
@@ -135,22 +135,22 @@ Public Class Form1
         proximo.Enabled = False
         proximo.Text = "Aguarde"
         Randomize()
-        ' r2 is a random number from 0 to 99999, sent as cod so each visit URL differs.
-        Dim r2 = CInt(Int(100000 * Rnd()))
-        WebBrowser1.Navigate(URLsis & "prvisita.php?SiteC=" & Net.WebUtility.UrlEncode(siteescolhido.SelectedItem) & "&cod=" & r2 & "&Aceita=" & Net.WebUtility.UrlEncode(AceitaPorno) & "&Categoria=" & Net.WebUtility.UrlEncode(CatAt))
+        ' cod is a random number from 0 to 99999, so each visit URL differs.
+        Dim cod = CInt(Int(100000 * Rnd()))
+        WebBrowser1.Navigate(URLsis & "prvisita.php?SiteC=" & Net.WebUtility.UrlEncode(siteescolhido.SelectedItem) & "&cod=" & cod & "&Aceita=" & Net.WebUtility.UrlEncode(AceitaPorno) & "&Categoria=" & Net.WebUtility.UrlEncode(CatAt))
         Cvisitados = Cvisitados + 1
         Label11.Text = "Sites Visitados : " & Cvisitados
     End Sub
 
     Private Sub VerCréditosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerCréditosToolStripMenuItem.Click
-        Dim pes = ""
+        Dim sites = ""
         For Each item In SitesCad.Items
-            Dim pers = Split(item, ":::", 3)
-            If pes <> "" Then pes = pes & ";"
-            pes = pes & pers(1)
+            Dim campos = Split(item, ":::", 3)
+            If sites <> "" Then sites = sites & ";"
+            sites = sites & campos(1)
         Next
 
-        WebBrowser1.Navigate(URLsis & "creditos.php?Sites=" & Net.WebUtility.UrlEncode(pes))
+        WebBrowser1.Navigate(URLsis & "creditos.php?Sites=" & Net.WebUtility.UrlEncode(sites))
 
     End Sub
 
@@ -161,11 +161,11 @@ Public Class Form1
             Dim w = 0
             Padrao = 0
             For Each item As String In SitesCad.Items
-                Dim pers = Split(item, ":::", 3)
-                siteescolhido.Items.Add(pers(1))
+                Dim campos = Split(item, ":::", 3)
+                siteescolhido.Items.Add(campos(1))
                 ' The default is found again by its title in Label10. With duplicate titles the
                 ' last match wins, and if no title matches the default falls back to 0.
-                If Label10.Text = "Site Padrão Atual : " & pers(0) Then
+                If Label10.Text = "Site Padrão Atual : " & campos(0) Then
                     Padrao = w
                 End If
                 w = w + 1
@@ -177,9 +177,9 @@ Public Class Form1
 
     Private Sub siteescolhido_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles siteescolhido.SelectedIndexChanged
         SitesCad.SelectedIndex = siteescolhido.SelectedIndex
-        Dim pers = Split(SitesCad.SelectedItem, ":::", 3)
-        Label10.Text = "Site Padrão Atual : " & pers(0)
-        CatAt = pers(2)
+        Dim campos = Split(SitesCad.SelectedItem, ":::", 3)
+        Label10.Text = "Site Padrão Atual : " & campos(0)
+        CatAt = campos(2)
         ' SitesCad's selection is borrowed only to read the chosen entry, then put back on the
         ' saved default.
         SitesCad.SelectedIndex = Padrao
